@@ -98,7 +98,7 @@ Public Class Dispersion
 
         ' Each train has amplitude H/2 and travels at direction angle omega (radians).
         s = H1 / 2 * Math.Cos(k1 * x * Math.Cos(omega1) + k1 * y * Math.Sin(omega1) - g8 + phase1) +
-            H2 / 2 * Math.Cos(k2 * x * Math.Cos(omega2) + k2 * y * Math.Sin(omega2) + g10 + phase2)
+            H2 / 2 * Math.Cos(k2 * x * Math.Cos(omega2) + k2 * y * Math.Sin(omega2) - g10 + phase2)
 
         retZ = s
 

@@ -56,6 +56,7 @@ Public Class Form1
 
         ' Drawing through CreateGraphics is not kept by the PictureBox, so a repaint of the
         ' control erases it.
+        If g IsNot Nothing Then g.Dispose()
         g = PictureBox1.CreateGraphics
         ' dx and dy must be positive integers. They are loop steps and divisors for the grid size,
         ' and Integer.Parse throws on blank or decimal text.
@@ -139,8 +140,8 @@ Public Class Form1
         L1 = ht / dy
         ReDim Xs(W + 1, L1 + 1)
         ReDim Ys(W + 1, L1 + 1)
-        ReDim U(W * L1)
-        ReDim V(W * L1)
+        ReDim U(wt)
+        ReDim V(wt)
 
         For ix = 0 To wt Step dx
             i = 1 + ix / dx
@@ -161,7 +162,7 @@ Public Class Form1
                 xx = x * CTheta - y * STheta
                 yy = x * STheta + y * CTheta
                 Xe = -1 * xx * SinTheta + yy * CosTheta
-                Ye = -1 * xx * CosTheta * SinPhi - yy * SinTheta * CosPhi + retZ * SinPhi
+                Ye = -1 * xx * CosTheta * CosPhi - yy * SinTheta * CosPhi + retZ * SinPhi
                 Ze = -1 * xx * CosTheta * SinPhi - yy * SinTheta * SinPhi - retZ * CosPhi + Le
                 ' Le keeps Ze positive. With the defaults, Le = 1000 outweighs the grid's reach of
                 ' about 372 times sin(phi) plus the scaled elevation. If Ze reaches 0, the
@@ -205,7 +206,7 @@ Public Class Form1
 
         ' U starts at the top edge and V at the bottom edge, so any on-screen point passes the
         ' first visibility test.
-        For i = 0 To W * L1
+        For i = 0 To wt
             U(i) = 0
             V(i) = PictureBox1.Height
 
@@ -224,10 +225,10 @@ Public Class Form1
                     Vp = Ys(i, j + 1)
 
                     ' Up is a screen x-coordinate used as an index into U and V, so it must fall
-                    ' within 0..W*L1 or the lookup throws.
+                    ' within 0..wt, the picture's width, or the lookup throws.
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(i) = Vp
-                        U(i) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next
@@ -242,8 +243,8 @@ Public Class Form1
                     Up = Xs(i + 1, j)
                     Vp = Ys(i + 1, j)
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(j) = Vp
-                        U(j) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next
@@ -259,8 +260,8 @@ Public Class Form1
                     Vp = Ys(i, j + 1)
 
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(i) = Vp
-                        U(i) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next
@@ -272,8 +273,8 @@ Public Class Form1
                     Up = Xs(i + 1, j)
                     Vp = Ys(i + 1, j)
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(j) = Vp
-                        U(j) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next
@@ -349,6 +350,7 @@ Public Class Form1
         Dim Xs(,), Ys(,) As Integer
         Dim ht, wt As Integer
 
+        If g IsNot Nothing Then g.Dispose()
         g = PictureBox1.CreateGraphics
         dx = Integer.Parse(Xdis.Text)
         dy = Integer.Parse(Ydis.Text)
@@ -421,8 +423,8 @@ Public Class Form1
         L1 = ht / dy
         ReDim Xs(W + 1, L1 + 1)
         ReDim Ys(W + 1, L1 + 1)
-        ReDim U(W * L1)
-        ReDim V(W * L1)
+        ReDim U(wt)
+        ReDim V(wt)
 
 230:
         ' GoTo 230 jumps back here for every frame. Only the surface and its projection are
@@ -441,7 +443,7 @@ Public Class Form1
                 xx = x * CTheta - y * STheta
                 yy = x * STheta + y * CTheta
                 Xe = -1 * xx * SinTheta + yy * CosTheta
-                Ye = -1 * xx * CosTheta * SinPhi - yy * SinTheta * CosPhi + retZ * SinPhi
+                Ye = -1 * xx * CosTheta * CosPhi - yy * SinTheta * CosPhi + retZ * SinPhi
                 Ze = -1 * xx * CosTheta * SinPhi - yy * SinTheta * SinPhi - retZ * CosPhi + Le
                 Sx = Sx0 + Ls * Xe / Ze
                 Sy = Sy0 - Ls * Ye / Ze
@@ -481,7 +483,7 @@ Public Class Form1
         Next
 
 
-        For i = 0 To W * L1
+        For i = 0 To wt
             U(i) = 0
             V(i) = PictureBox1.Height
 
@@ -498,8 +500,8 @@ Public Class Form1
                     Vp = Ys(i, j + 1)
 
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(i) = Vp
-                        U(i) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next
@@ -514,8 +516,8 @@ Public Class Form1
                     Up = Xs(i + 1, j)
                     Vp = Ys(i + 1, j)
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(j) = Vp
-                        U(j) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next
@@ -531,8 +533,8 @@ Public Class Form1
                     Vp = Ys(i, j + 1)
 
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(i) = Vp
-                        U(i) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next
@@ -544,8 +546,8 @@ Public Class Form1
                     Up = Xs(i + 1, j)
                     Vp = Ys(i + 1, j)
                     If (Vp < V(Up)) Or (Vp > U(Up)) Then
-                        V(j) = Vp
-                        U(j) = Vp
+                        V(Up) = Vp
+                        U(Up) = Vp
                         g.DrawLine(pen, Xp, Yp, Up, Vp)
                     End If
                 Next

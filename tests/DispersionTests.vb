@@ -32,10 +32,10 @@ Public Class DispersionTests
         Dim wave As New Dispersion
         Dim x As Double = 40, y As Double = -25, t As Double = 1.3
         wave.GetZ(x, y, 8, 0.0887, 1, 0.5, 0.2, 6, 0.1299, 1.5, -0.5, 0.1, t)
-        ' the incident wave (入射波) advances with −ωt, the reverse wave (逆向波) with +ωt
+        ' both trains advance with −ωt, each toward its own direction angle
         Dim expected As Double =
             1 / 2 * Math.Cos(0.0887 * x * Math.Cos(0.5) + 0.0887 * y * Math.Sin(0.5) - 2 * Math.PI / 8 * t + 0.2) +
-            1.5 / 2 * Math.Cos(0.1299 * x * Math.Cos(-0.5) + 0.1299 * y * Math.Sin(-0.5) + 2 * Math.PI / 6 * t + 0.1)
+            1.5 / 2 * Math.Cos(0.1299 * x * Math.Cos(-0.5) + 0.1299 * y * Math.Sin(-0.5) - 2 * Math.PI / 6 * t + 0.1)
         Assert.Equal(expected, wave.retZ, 12)
     End Sub
 

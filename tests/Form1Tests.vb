@@ -32,6 +32,15 @@ Public Class Form1Tests
         Return count
     End Function
 
+    ' Seen from straight above, the surface spreads over the picture rather than lying on one line.
+    ' The 25-pixel grid has fewer points than the picture is wide.
+    Private Shared Sub TopViewOnWideGrid(form As Form1)
+        form.Thetaa.Text = "0"
+        form.Phii.Text = "0"
+        form.Xdis.Text = "25"
+        form.Ydis.Text = "25"
+    End Sub
+
     <Fact>
     Public Sub Start_OpensForm1AndRunsUntilClosed()
         Dim exe As String = GetType(Form1).Assembly.Location
@@ -46,6 +55,9 @@ Public Class Form1Tests
     <Fact>
     Public Sub Button1_ShowsBothWavesAndDrawsEachType()
         Dim form As Form1 = FilledForm()
+        TopViewOnWideGrid(form)
+        form.Button1.PerformClick()
+        Assert.True(BluePixels(form) > 1000)
         For Each waveType As String In {"4", "1", "2", "3"}
             form.Wtype.Text = waveType
             form.Button1.PerformClick()
@@ -62,6 +74,7 @@ Public Class Form1Tests
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim form As Form1 = FilledForm()
         Dim time As FieldInfo = GetType(Form1).GetField("time", BindingFlags.NonPublic Or BindingFlags.Instance)
+        TopViewOnWideGrid(form)
         Dim clock As Stopwatch = Stopwatch.StartNew()
         form.Button2.PerformClick()
         Assert.Equal("70.854", form.Length1.Text)
