@@ -37,8 +37,8 @@ Public Class Form1
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         '計算波長、波速、群速度
-        Dim kk, LL, CC, CCg As Double
-        Dim kkk, LLL, CCC, CCCg As Double
+        Dim k1 As Double
+        Dim k2 As Double
         '顯示波動
         Dim dx, dy As Integer
         Dim WaveType, dep, Theta, phi As Double
@@ -84,7 +84,6 @@ Public Class Form1
 
         Dim dispers10 As New Dispersion
         dispers10.Newton(dep, period)
-        Dim CS As Double = period / 8.0
         Freq1.Text = dispers10.k.ToString("f3")
         Length1.Text = dispers10.L.ToString("f3")
         velocity1.Text = dispers10.C.ToString("f3")
@@ -93,10 +92,7 @@ Public Class Form1
 
         ' Wave 1's results are copied out here because the second Newton call's results are read
         ' from the same members.
-        kk = dispers10.k
-        LL = dispers10.L
-        CC = dispers10.C
-        CCg = dispers10.Cg
+        k1 = dispers10.k
 
         dispers10.Newton(dep, per2)
         Freq2.Text = dispers10.k.ToString("f3")
@@ -105,10 +101,7 @@ Public Class Form1
         group2.Text = dispers10.Cg.ToString("f3")
         dToL2.Text = (dep / dispers10.L).ToString("f3")
 
-        kkk = dispers10.k
-        LLL = dispers10.L
-        CCC = dispers10.C
-        CCCg = dispers10.Cg
+        k2 = dispers10.k
 
         ' Degrees are converted to radians for Math.Sin and Math.Cos. For example, 30 becomes
         ' about 0.5236.
@@ -152,7 +145,7 @@ Public Class Form1
                 j = 1 + iy / dy
                 y = ht / 2 - iy
 
-                dispers10.GetZ(x, y, period, kk, height, Thet1, phase1, per2, kkk, height2, Thet2, phase2, time)
+                dispers10.GetZ(x, y, period, k1, height, Thet1, phase1, per2, k2, height2, Thet2, phase2, time)
                 ' The elevation is exaggerated by ratio (10) before projection, matching the
                 ' on-form note.
                 retZ = dispers10.retZ * ratio
@@ -333,8 +326,8 @@ Public Class Form1
     ''' </summary>
     Private Async Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         '計算波長、波速、群速度
-        Dim kk, LL, CC, CCg As Double
-        Dim kkk, LLL, CCC, CCCg As Double
+        Dim k1 As Double
+        Dim k2 As Double
         '顯示波動
         Dim dx, dy As Integer
         Dim WaveType, dep, Theta, phi As Double
@@ -376,17 +369,14 @@ Public Class Form1
         dispers10.Newton(dep, period)
         ' Each frame advances time by 1/16 of wave 1's period. For example, T1 = 8 s gives 0.5 s
         ' per frame, so 16 frames span one period, and at 500 ms per frame that takes about 8 s.
-        Dim CS As Double = period / 16.0
+        Dim timeStep As Double = period / 16.0
         Freq1.Text = dispers10.k.ToString("f3")
         Length1.Text = dispers10.L.ToString("f3")
         velocity1.Text = dispers10.C.ToString("f3")
         group1.Text = dispers10.Cg.ToString("f3")
         dToL1.Text = (dep / dispers10.L).ToString("f3")
 
-        kk = dispers10.k
-        LL = dispers10.L
-        CC = dispers10.C
-        CCg = dispers10.Cg
+        k1 = dispers10.k
 
         dispers10.Newton(dep, per2)
         Freq2.Text = dispers10.k.ToString("f3")
@@ -395,10 +385,7 @@ Public Class Form1
         group2.Text = dispers10.Cg.ToString("f3")
         dToL2.Text = (dep / dispers10.L).ToString("f3")
 
-        kkk = dispers10.k
-        LLL = dispers10.L
-        CCC = dispers10.C
-        CCCg = dispers10.Cg
+        k2 = dispers10.k
 
         Theta = (Math.PI * Theta) / 180
         phi = (Math.PI * phi) / 180
@@ -426,8 +413,8 @@ Public Class Form1
         ReDim U(wt)
         ReDim V(wt)
 
-230:
-        ' GoTo 230 jumps back here for every frame. Only the surface and its projection are
+NextFrame:
+        ' GoTo NextFrame jumps back here for every frame. Only the surface and its projection are
         ' recomputed at the new time; parsing, the dispersion solve and the view setup run once
         ' per click.
         For ix = 0 To wt Step dx
@@ -437,7 +424,7 @@ Public Class Form1
                 j = 1 + iy / dy
                 y = ht / 2 - iy
 
-                dispers10.GetZ(x, y, period, kk, height, Thet1, phase1, per2, kkk, height2, Thet2, phase2, time)
+                dispers10.GetZ(x, y, period, k1, height, Thet1, phase1, per2, k2, height2, Thet2, phase2, time)
                 retZ = dispers10.retZ * ratio
 
                 xx = x * CTheta - y * STheta
@@ -558,16 +545,16 @@ Public Class Form1
         ' frame stays visible for the whole delay.
         Await Task.Delay(500)
         g.Clear(Color.FromKnownColor(KnownColor.Control))
-        time += CS
-        ' Both branches jump back to 230, so the loop has no exit of its own.
+        time += timeStep
+        ' Both branches jump back to NextFrame, so the loop has no exit of its own.
         If time = period Then
             time = 0.0
         Else
-            GoTo 230
+            GoTo NextFrame
 
 
         End If
-        GoTo 230
+        GoTo NextFrame
 
 
     End Sub
