@@ -82,26 +82,26 @@ Public Class Form1
         phase1 = Double.Parse(phasee1.Text)
         phase2 = Double.Parse(phasee2.Text)
 
-        Dim dispers10 As New Dispersion
-        dispers10.Newton(dep, period)
-        Freq1.Text = dispers10.k.ToString("f3")
-        Length1.Text = dispers10.L.ToString("f3")
-        velocity1.Text = dispers10.C.ToString("f3")
-        group1.Text = dispers10.Cg.ToString("f3")
-        dToL1.Text = (dep / dispers10.L).ToString("f3")
+        Dim wave As New Dispersion
+        wave.Newton(dep, period)
+        Freq1.Text = wave.k.ToString("f3")
+        Length1.Text = wave.L.ToString("f3")
+        velocity1.Text = wave.C.ToString("f3")
+        group1.Text = wave.Cg.ToString("f3")
+        dToL1.Text = (dep / wave.L).ToString("f3")
 
         ' Wave 1's results are copied out here because the second Newton call's results are read
         ' from the same members.
-        k1 = dispers10.k
+        k1 = wave.k
 
-        dispers10.Newton(dep, per2)
-        Freq2.Text = dispers10.k.ToString("f3")
-        Length2.Text = dispers10.L.ToString("f3")
-        velocity2.Text = dispers10.C.ToString("f3")
-        group2.Text = dispers10.Cg.ToString("f3")
-        dToL2.Text = (dep / dispers10.L).ToString("f3")
+        wave.Newton(dep, per2)
+        Freq2.Text = wave.k.ToString("f3")
+        Length2.Text = wave.L.ToString("f3")
+        velocity2.Text = wave.C.ToString("f3")
+        group2.Text = wave.Cg.ToString("f3")
+        dToL2.Text = (dep / wave.L).ToString("f3")
 
-        k2 = dispers10.k
+        k2 = wave.k
 
         ' Degrees are converted to radians for Math.Sin and Math.Cos. For example, 30 becomes
         ' about 0.5236.
@@ -145,10 +145,10 @@ Public Class Form1
                 j = 1 + iy / dy
                 y = ht / 2 - iy
 
-                dispers10.GetZ(x, y, period, k1, height, Thet1, phase1, per2, k2, height2, Thet2, phase2, time)
+                wave.GetZ(x, y, period, k1, height, Thet1, phase1, per2, k2, height2, Thet2, phase2, time)
                 ' The elevation is exaggerated by ratio (10) before projection, matching the
                 ' on-form note.
-                retZ = dispers10.retZ * ratio
+                retZ = wave.retZ * ratio
 
                 ' This rotates the grid point by -Theta, then projects it onto a view with
                 ' horizontal angle Theta and zenith angle phi.
@@ -365,27 +365,27 @@ Public Class Form1
         phase1 = Double.Parse(phasee1.Text)
         phase2 = Double.Parse(phasee2.Text)
 
-        Dim dispers10 As New Dispersion
-        dispers10.Newton(dep, period)
+        Dim wave As New Dispersion
+        wave.Newton(dep, period)
         ' Each frame advances time by 1/16 of wave 1's period. For example, T1 = 8 s gives 0.5 s
         ' per frame, so 16 frames span one period, and at 500 ms per frame that takes about 8 s.
         Dim timeStep As Double = period / 16.0
-        Freq1.Text = dispers10.k.ToString("f3")
-        Length1.Text = dispers10.L.ToString("f3")
-        velocity1.Text = dispers10.C.ToString("f3")
-        group1.Text = dispers10.Cg.ToString("f3")
-        dToL1.Text = (dep / dispers10.L).ToString("f3")
+        Freq1.Text = wave.k.ToString("f3")
+        Length1.Text = wave.L.ToString("f3")
+        velocity1.Text = wave.C.ToString("f3")
+        group1.Text = wave.Cg.ToString("f3")
+        dToL1.Text = (dep / wave.L).ToString("f3")
 
-        k1 = dispers10.k
+        k1 = wave.k
 
-        dispers10.Newton(dep, per2)
-        Freq2.Text = dispers10.k.ToString("f3")
-        Length2.Text = dispers10.L.ToString("f3")
-        velocity2.Text = dispers10.C.ToString("f3")
-        group2.Text = dispers10.Cg.ToString("f3")
-        dToL2.Text = (dep / dispers10.L).ToString("f3")
+        wave.Newton(dep, per2)
+        Freq2.Text = wave.k.ToString("f3")
+        Length2.Text = wave.L.ToString("f3")
+        velocity2.Text = wave.C.ToString("f3")
+        group2.Text = wave.Cg.ToString("f3")
+        dToL2.Text = (dep / wave.L).ToString("f3")
 
-        k2 = dispers10.k
+        k2 = wave.k
 
         Theta = (Math.PI * Theta) / 180
         phi = (Math.PI * phi) / 180
@@ -424,8 +424,8 @@ NextFrame:
                 j = 1 + iy / dy
                 y = ht / 2 - iy
 
-                dispers10.GetZ(x, y, period, k1, height, Thet1, phase1, per2, k2, height2, Thet2, phase2, time)
-                retZ = dispers10.retZ * ratio
+                wave.GetZ(x, y, period, k1, height, Thet1, phase1, per2, k2, height2, Thet2, phase2, time)
+                retZ = wave.retZ * ratio
 
                 xx = x * CTheta - y * STheta
                 yy = x * STheta + y * CTheta
